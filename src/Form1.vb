@@ -38,10 +38,9 @@ Public Class Form1
     Private Sub Timer1_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles Timer1.Tick
         Do While SerialPort1.BytesToRead > 2
             c1 = SerialPort1.ReadByte()                                   'Leer dato recibido
-            c2 = SerialPort1.ReadByte()
             ' Each sample arrives as the marker bytes 100 and 200 followed by the high byte and
-            ' then the low byte.
-            If (c1 = 100) And (c2 = 200) Then
+            ' then the low byte. c2 holds the byte read before c1.
+            If (c2 = 100) And (c1 = 200) Then
                 estado = 0
                 H = SerialPort1.ReadByte()
                 L = SerialPort1.ReadByte()
