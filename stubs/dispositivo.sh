@@ -7,7 +7,6 @@
 set -u
 dir=$(mktemp -d)
 socat pty,raw,echo=0,link="$dir/programa" pty,raw,echo=0,link="$dir/dispositivo" &
-socat_pid=$!
 while [ ! -e "$dir/programa" ] || [ ! -e "$dir/dispositivo" ]; do sleep 0.1; done
 echo "$dir/programa"
 exec 3<>"$dir/dispositivo"
@@ -19,6 +18,5 @@ while read -r valor; do
     sleep "$periodo"
 done
 sleep 3
-kill $socat_pid 2>/dev/null
 pkill -P $$ 2>/dev/null
 rm -rf "$dir"
