@@ -112,24 +112,32 @@ Public Class Form1
         If Abierto = False Then                                         'Si no se ha abierto el puerto...
             SerialPort1.BaudRate = Baudios.Text                         'Obtener la velocidad para configurar el puerto
             SerialPort1.PortName = ComAUsar.Text                         'Obtener el puerto que se va a usar
-            SerialPort1.Open()                                              'Abrir puerto
-            ' The timer ticks on the UI thread, so no tick can run until this handler returns and
-            ' the bitmaps below exist.
-            Timer1.Enabled = True                                           'Habilitar el temporizador
-            ' The width is fixed when the port opens. That is why Fs and SegundosVentana stay
-            ' disabled while the port is open.
-            AnchoGrafica = Val(Fs.Text) * Val(SegundosVentana.Text)
-            Imagen1 = New Bitmap(AnchoGrafica, 256)                       'Declarar imagen en memoria
-            Imagen2 = New Bitmap(AnchoGrafica, 256)                       'Declarar imagen en memoria
-            Grafica1 = Graphics.FromImage(Imagen1)                          'Área donde se puede grafica en el mapa de bits en memoria
-            Grafica2 = Graphics.FromImage(Imagen2)                          'Área donde se puede grafica en el mapa de bits en memoria
-            ColorFondo = New Pen(Brushes.Black, 3)                          'Color negro
-            ColorLinea = New Pen(Brushes.Yellow, 3)                         'Color amarillo
-            CloneRect = New Rectangle(1, 0, AnchoGrafica - 1, 256)          'Tamaño del cuadro a recortar
-            format = Imagen1.PixelFormat                                    ' Tomar el formato de píxel actual
-            x = 0                                                           'Apuntarle al primer dato del arreglo
-            ' Every open truncates the file, so anything recorded in an earlier session is lost.
-            Archivo = System.IO.File.Create(NombreArchivo.Text)           'Vaciar archivo
+            Try
+                SerialPort1.Open()                                              'Abrir puerto
+                ' The timer ticks on the UI thread, so no tick can run until this handler returns and
+                ' the bitmaps below exist.
+                Timer1.Enabled = True                                           'Habilitar el temporizador
+                ' The width is fixed when the port opens. That is why Fs and SegundosVentana stay
+                ' disabled while the port is open.
+                AnchoGrafica = Val(Fs.Text) * Val(SegundosVentana.Text)
+                Imagen1 = New Bitmap(AnchoGrafica, 256)                       'Declarar imagen en memoria
+                Imagen2 = New Bitmap(AnchoGrafica, 256)                       'Declarar imagen en memoria
+                Grafica1 = Graphics.FromImage(Imagen1)                          'Área donde se puede grafica en el mapa de bits en memoria
+                Grafica2 = Graphics.FromImage(Imagen2)                          'Área donde se puede grafica en el mapa de bits en memoria
+                ColorFondo = New Pen(Brushes.Black, 3)                          'Color negro
+                ColorLinea = New Pen(Brushes.Yellow, 3)                         'Color amarillo
+                CloneRect = New Rectangle(1, 0, AnchoGrafica - 1, 256)          'Tamaño del cuadro a recortar
+                format = Imagen1.PixelFormat                                    ' Tomar el formato de píxel actual
+                x = 0                                                           'Apuntarle al primer dato del arreglo
+                ' Every open truncates the file, so anything recorded in an earlier session is lost.
+                Archivo = System.IO.File.Create(NombreArchivo.Text)           'Vaciar archivo
+            Catch ex As Exception
+                ' A failure here leaves the port closed and the timer stopped, so it can be opened again.
+                Timer1.Enabled = False
+                SerialPort1.Close()
+                MsgBox(ex.Message)
+                Exit Sub
+            End Try
 
             Abierto = True                                                  'Almacenar que está abierto 
             Abrir.Text = "CERRAR PUERTO"
@@ -149,6 +157,12 @@ Public Class Form1
             Abierto = False
             ' Closing the file also ends any recording still in progress.
             Archivo.Close()                                                 'Terminar de vaciar archivo
+            ' The next open makes new ones. Imagen1 is kept because the graph still shows it.
+            Grafica1.Dispose()
+            Grafica2.Dispose()
+            Imagen2.Dispose()
+            ColorFondo.Dispose()
+            ColorLinea.Dispose()
             Abrir.Text = "ABRIR PUERTO"
 
             Label7.Enabled = False
@@ -165,8 +179,14 @@ Public Class Form1
 
     Private Sub Enviar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Enviar.Click
         Dim w As Byte
-        ' Int truncates downward, so "12.7" sends 12. The Byte assignment accepts only 0 to 255.
-        w = Int(ValorEnviar.Text)
+        ' Int truncates downward, so "12.7" sends 12. The Byte assignment accepts only 0 to 255;
+        ' anything else is reported and nothing is sent.
+        Try
+            w = Int(ValorEnviar.Text)
+        Catch
+            MsgBox("El valor a enviar debe ser un número de 0 a 255")
+            Exit Sub
+        End Try
         SerialPort1.Write(New Byte() {w}, 0, 1)
     End Sub
 

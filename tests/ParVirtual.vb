@@ -44,6 +44,17 @@ Public Class ParVirtual
         Loop
     End Sub
 
+    ' Presses the button and closes the message box that it shows; tells whether one was shown.
+    Public Shared Function MuestraMensaje(boton As Button) As Boolean
+        Using t As New Timer() With {.Interval = 100, .Enabled = True}
+            AddHandler t.Tick, Sub()
+                                   Dim caja = Application.OpenForms.OfType(Of Form)().FirstOrDefault(Function(o) o.Modal)
+                                   If caja IsNot Nothing Then MuestraMensaje = True : caja.Close()
+                               End Sub
+            boton.PerformClick()
+        End Using
+    End Function
+
     Public Sub Dispose() Implements IDisposable.Dispose
         Dispositivo.Close()
         Socat.Kill()
