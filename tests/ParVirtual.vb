@@ -12,10 +12,7 @@ Public Class ParVirtual
         Directory.CreateDirectory(Carpeta)
         Dim extremo = Path.Combine(Carpeta, "dispositivo")
         Socat = Process.Start("socat", $"pty,raw,echo=0,link={Programa} pty,raw,echo=0,link={extremo}")
-        Dim limite = Date.Now.AddSeconds(5)
-        Do Until (File.Exists(Programa) And File.Exists(extremo)) OrElse Date.Now > limite
-            Threading.Thread.Sleep(20)
-        Loop
+        Esperar(Function() File.Exists(Programa) And File.Exists(extremo))
         Dispositivo = New SerialPort(extremo) With {.ReadTimeout = 5000}
         Dispositivo.Open()
     End Sub
